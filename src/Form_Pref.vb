@@ -36,7 +36,7 @@ Public Class Form_Pref
         Label5.Text = strL_Button3
         Label6.Text = strL_Button4
 
-        ' Setting Checked fires the CheckStateChanged handlers below, which enable the related
+        ' Setting Checked fires the CheckedChanged handlers below, which enable the related
         ' boxes. A value left False fires nothing, so those boxes keep the disabled state set in
         ' the designer.
         CheckBox1.Checked = blUseSound
@@ -91,17 +91,17 @@ Public Class Form_Pref
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckStateChanged
+    Private Sub CheckBox1_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         TextBox1.Enabled = CheckBox1.Checked
         Button1.Enabled = CheckBox1.Checked
     End Sub
 
-    Private Sub CheckBox2_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckStateChanged
+    Private Sub CheckBox2_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         ' Slide sensitivity can be edited only while one-tap slide is off.
         TextBox6.Enabled = Not (CheckBox2.Checked)
     End Sub
 
-    Private Sub CheckBox3_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckStateChanged
+    Private Sub CheckBox3_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         TextBox7.Enabled = CheckBox3.Checked
         Button2.Enabled = CheckBox3.Checked
     End Sub
@@ -109,7 +109,7 @@ Public Class Form_Pref
     ''' <summary>
     ''' The alert sound option can be changed only while the notify alert is on.
     ''' </summary>
-    Private Sub CheckBox4_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckStateChanged
+    Private Sub CheckBox4_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         TextBox8.Enabled = CheckBox4.Checked
         CheckBox3.Enabled = CheckBox4.Checked
     End Sub
