@@ -8,7 +8,7 @@ Friend Module Module1
     Public intSlideSens As Integer = 80
 #Region "System Libraries"
     Public Declare Function WCE_PlaySound Lib "CoreDll.dll" Alias "PlaySound" ( _
-                                             ByRef szSound As String, _
+                                             ByVal szSound As String, _
                                              ByVal hMod As IntPtr, ByVal flags As Integer) As Integer
     ''' <summary>
     ''' Same PlaySound entry point for sounds held in memory: use it with SND_MEMORY and a byte

@@ -30,6 +30,7 @@ Public Class Wireless
 
 End Class
 
+<StructLayout(LayoutKind.Sequential)> _
 Public Class ProcessInfo
     ' Fields
     Public hProcess As IntPtr
