@@ -22,13 +22,10 @@ Public Class PrefTests
                 p.CheckBox5.Checked, p.CheckBox6.Checked, p.chkDisableSuspend.Checked}
     End Function
 
-    Private Shared Function Names() As String()
-        Return {Main.TextBox1.Text, Main.TextBox2.Text, Main.TextBox3.Text, Main.TextBox4.Text}
-    End Function
-
     Private Shared Function Saved() As Object()
         Return {blUseSound, blTapSlide, blLapSound, blLapNotify, blVibrate, blSwVibrate, blDisableSuspend,
-                strWavFile, strWavFile2, intLapNotifyTime, intSlideSens, String.Join("|", Names())}
+                strWavFile, strWavFile2, intLapNotifyTime, intSlideSens,
+                String.Join("|", Main.TextBox1.Text, Main.TextBox2.Text, Main.TextBox3.Text, Main.TextBox4.Text)}
     End Function
 
     <Fact>
