@@ -80,13 +80,13 @@ Public Class Form_Pref
 
             strWavFile = TextBox1.Text
             strWavFile2 = TextBox7.Text
-            intLapNotifyTime = TextBox8.Text
+            If IsNumeric(TextBox8.Text) Then intLapNotifyTime = TextBox8.Text
 
             Form1.TextBox1.Text = TextBox2.Text
             Form1.TextBox2.Text = TextBox3.Text
             Form1.TextBox3.Text = TextBox4.Text
             Form1.TextBox4.Text = TextBox5.Text
-            intSlideSens = TextBox6.Text
+            If IsNumeric(TextBox6.Text) Then intSlideSens = TextBox6.Text
 
         End If
     End Sub

@@ -20,7 +20,7 @@ Friend Module Module1
 
     Public Const KEYEVENTF_SILENT As Integer = 4
     Public Const VK_MBUTTON As Integer = 4
-    Public Declare Sub keybd_event Lib "coredll" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlag As Long, ByVal dwExtraInfo As Long)
+    Public Declare Sub keybd_event Lib "coredll" (ByVal bVk As Byte, ByVal bScan As Byte, ByVal dwFlag As Integer, ByVal dwExtraInfo As Integer)
 
     ''' <summary>
     ''' Bit values for the PlaySound flags argument, combined with Or, e.g. SND_FILENAME Or

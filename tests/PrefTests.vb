@@ -75,6 +75,11 @@ Public Class PrefTests
                      p.Close()
                  End Sub)
         Assert.Equal(ok, Saved())
+        WithPref(Sub(p)
+                     p.TextBox8.Text = "abc" : p.TextBox6.Text = "" : p.TextBox5.Text = "Eve"
+                     p.MenuItem1.PerformClick()
+                 End Sub)
+        Assert.Equal(New Object() {38, 46, "Eve"}, {intLapNotifyTime, intSlideSens, Main.TextBox4.Text})
     End Sub
 
     <Fact>

@@ -87,10 +87,9 @@ int PlaySound(const void *sound, void *hmod, int32_t flags)
     return ok;
 }
 
-void keybd_event(uint8_t vk, uint8_t scan, int64_t flags, int64_t extra)
+void keybd_event(uint8_t vk, uint8_t scan, uint32_t flags, uint32_t extra)
 {
-    fprintf(stderr, "coredll: key event vk=%u scan=%u flags=%lld extra=%lld\n",
-            vk, scan, (long long)flags, (long long)extra);
+    fprintf(stderr, "coredll: key event vk=%u scan=%u flags=%u extra=%u\n", vk, scan, flags, extra);
 }
 
 int CreateProcess(const char *image, const char *cmdline, void *pa, void *ta, int32_t inherit,
