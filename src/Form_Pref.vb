@@ -9,7 +9,7 @@ Public Class Form_Pref
     ''' True between MouseDown and MouseUp on Panel1 to Panel4; only then does MouseMove scroll the
     ''' form.
     ''' </summary>
-    Dim blPressed As Integer
+    Dim blPressed As Boolean
 
 #End Region
 

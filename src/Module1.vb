@@ -58,7 +58,7 @@ Friend Module Module1
     ''' Pre-alert lead time in seconds before the lap, matching the "Pre Alert Time(sec)" caption.
     ''' </summary>
     Public intLapNotifyTime As Integer = 10
-    Public blDisableSuspend = True
+    Public blDisableSuspend As Boolean = True
 #End Region
 
 
