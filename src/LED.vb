@@ -7,7 +7,7 @@ Public Class LED
 
     'Unit settings
     Private Const NLED_SETTINGS_INFO_ID As Integer = 2
-    Private Declare Function NLedSetDevice Lib "coredll.dll" (ByVal nID As Integer, ByRef pOutput As NLED_SETTINGS_INFO) As Boolean
+    Private Declare Function NLedSetDevice Lib "coredll.dll" (ByVal nID As Integer, ByRef pInput As NLED_SETTINGS_INFO) As Boolean
 
     Private Structure NLED_COUNT_INFO
         Public cLeds As Integer
