@@ -42,7 +42,7 @@ Public Class LED
         Dim LedInfo As NLED_COUNT_INFO
         Dim LedCount As Integer
         LedCount = 0
-        If Not (NLedGetDeviceInfo(NLED_COUNT_INFO_ID, LedInfo) = False) Then
+        If NLedGetDeviceInfo(NLED_COUNT_INFO_ID, LedInfo) Then
             LedCount = LedInfo.cLeds
         End If
         Return LedCount

@@ -24,8 +24,8 @@ Public Class Wireless
         ' to get the handles back.
         If pi Is Nothing Then pi = New ProcessInfo
         Dim si(127) As Byte
-        Return Not (CreateProcess(ExeName, CmdLine, IntPtr.Zero, IntPtr.Zero, _
-                                       0, 0, IntPtr.Zero, IntPtr.Zero, si, pi) = 0)
+        Return CreateProcess(ExeName, CmdLine, IntPtr.Zero, IntPtr.Zero, _
+                             0, 0, IntPtr.Zero, IntPtr.Zero, si, pi) <> 0
     End Function
 
 End Class
