@@ -132,10 +132,8 @@ Public Class Form_Pref
 
         OpenFileDialog1.InitialDirectory = sFolder
         OpenFileDialog1.FileName = sFileName
-        Dim result As DialogResult
-        result = OpenFileDialog1.ShowDialog
         ' Any result other than OK leaves the current path unchanged.
-        If result = Windows.Forms.DialogResult.OK Then
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             TextBox1.Text = OpenFileDialog1.FileName
         End If
 
@@ -158,9 +156,7 @@ Public Class Form_Pref
 
         OpenFileDialog1.InitialDirectory = sFolder
         OpenFileDialog1.FileName = sFileName
-        Dim result As DialogResult
-        result = OpenFileDialog1.ShowDialog
-        If result = Windows.Forms.DialogResult.OK Then
+        If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             TextBox7.Text = OpenFileDialog1.FileName
         End If
 
