@@ -91,17 +91,17 @@ Public Class Form_Pref
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
+    Private Sub CheckBox1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         TextBox1.Enabled = CheckBox1.Checked
         Button1.Enabled = CheckBox1.Checked
     End Sub
 
-    Private Sub CheckBox2_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
+    Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         ' Slide sensitivity can be edited only while one-tap slide is off.
         TextBox6.Enabled = Not (CheckBox2.Checked)
     End Sub
 
-    Private Sub CheckBox3_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
+    Private Sub CheckBox3_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         TextBox7.Enabled = CheckBox3.Checked
         Button2.Enabled = CheckBox3.Checked
     End Sub
@@ -109,7 +109,7 @@ Public Class Form_Pref
     ''' <summary>
     ''' The alert sound option can be changed only while the notify alert is on.
     ''' </summary>
-    Private Sub CheckBox4_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
+    Private Sub CheckBox4_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
         TextBox8.Enabled = CheckBox4.Checked
         CheckBox3.Enabled = CheckBox4.Checked
     End Sub
